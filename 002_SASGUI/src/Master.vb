@@ -20,6 +20,11 @@ Friend Class Master
     Private Sub Master_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Both views are filled before Pload clears. The bound controls fill in during this step,
         ' and their TextChanged events must not count as edits.
+        ' Mono's BindingSource drops a relation DataMember that is set while its parent source is
+        ' still initializing, so the relation is named again here, once both sources are ready;
+        ' and Mono's Binding needs a converter between the Boolean columns and CheckState.
+        ComponentModel.TypeDescriptor.AddAttributes(GetType(CheckState), New ComponentModel.TypeConverterAttribute(GetType(CheckStateConverter)))
+        Me.Vw_configsBindingSource.DataMember = "vw_configs_vw_configsummary"
         Me.Vw_configsTableAdapter.Fill(Me.SASConfigDataSet2.vw_configs)
         Me.Vw_configsummaryTableAdapter.Fill(Me.SASConfigDataSet2.vw_configsummary)
         Pload = False

@@ -1,15 +1,19 @@
 Imports System.Diagnostics
 Imports Xunit
 
+<Collection("Program")>
 Public Class StartTests
 
     <Fact>
     Public Sub MainWindowShowsCoreVersionFirst()
-        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
-        Dim form As SASGUI.MainForm = SASGUI.My.MyProject.Forms.MainForm
-        Dim version As String = FileVersionInfo.GetVersionInfo(GetType(CoreSAS.CoreSAS).Assembly.Location).FileVersion
-        Assert.Equal("Scanned Application Service", form.Text)
-        Assert.Equal("System Version:" & version, form.flxstatus(1, 2))
+        Dim main As MainForm = ShowMainForm()
+        Try
+            Dim version As String = FileVersionInfo.GetVersionInfo(GetType(CoreSAS.CoreSAS).Assembly.Location).FileVersion
+            Assert.Equal("Scanned Application Service", main.Text)
+            Assert.Equal({"System Version:" & version}, Messages(main))
+        Finally
+            CloseMainForm()
+        End Try
     End Sub
 
 End Class
