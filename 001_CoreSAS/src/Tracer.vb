@@ -29,10 +29,10 @@ Public Class Tracer
 
         v_dir = CoreSAS.LogDir
 
-        ' Get folder and ensure ends with a backslash
+        ' Get folder and ensure ends with a directory separator
 
-        If Not v_dir.Substring(v_dir.Length - 1) = "\" Then
-            v_dir &= "\"
+        If Not v_dir.Substring(v_dir.Length - 1) = Path.DirectorySeparatorChar Then
+            v_dir &= Path.DirectorySeparatorChar
         End If
 
         ' Create a sub-directory on name
@@ -82,14 +82,14 @@ Public Class Tracer
             ' An empty name writes to WW.TRC.txt, and a name such as Orders writes to
             ' WW.Orders.txt, both in today's folder.
             If v_filename = "" Then
-                v_TraceFile = GetTraceDir(v_name) & "\WW.TRC.txt"
+                v_TraceFile = GetTraceDir(v_name) & Path.DirectorySeparatorChar & "WW.TRC.txt"
             Else
-                v_TraceFile = GetTraceDir(v_name) & "\WW." & v_filename & ".txt"
+                v_TraceFile = GetTraceDir(v_name) & Path.DirectorySeparatorChar & "WW." & v_filename & ".txt"
             End If
 
 
             If v_AddToGeneric Then
-                v_InfoFile = (GetTraceDir(v_name) & "\Information.txt")
+                v_InfoFile = (GetTraceDir(v_name) & Path.DirectorySeparatorChar & "Information.txt")
                 ' The header is written only when the file is first created, so each daily file
                 ' gets it once.
                 If Not System.IO.File.Exists(v_InfoFile) Then
