@@ -285,6 +285,7 @@ Public Class CoreSAS
             AccessDB = ConfigurationManager.AppSettings("AccessDB")
             MappedDriveLetter = ConfigurationManager.AppSettings("MappedDriveLetter")
             UNCPath = ConfigurationManager.AppSettings("UNCPath")
+            VMRFileIDBarcodeFieldName = ConfigurationManager.AppSettings("VMRFileIDBarcodeFieldName")
             ProcessActivity("End of start monitor routine. ExtractRecordsSQL:" & ExtractRecordsSQL)
 
             tmrMain.Interval = CInt(ConfigurationManager.AppSettings("MinutesToWait")) * 60000
