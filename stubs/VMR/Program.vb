@@ -57,6 +57,7 @@ Module Program
                                           w.WriteStartElement("soap", "Fault", SoapNamespace)
                                           w.WriteElementString("faultcode", "soap:Server")
                                           w.WriteElementString("faultstring", ex.Message)
+                                          w.WriteElementString("detail", "")
                                           w.WriteEndElement()
                                       End Sub)
             End Try
