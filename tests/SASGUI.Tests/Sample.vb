@@ -21,14 +21,17 @@ Public NotInheritable Class Sample
     Public Sub New()
         Dim source As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sample")
         If Directory.Exists(Folder) Then Directory.Delete(Folder, True)
-        For Each name As String In {"data", "schemas", "output", "lads", "logs", "scans"}
+        For Each name As String In {"output", "lads", "logs"}
             Directory.CreateDirectory(Path.Combine(Folder, name))
         Next
         For Each file As String In Directory.GetFiles(source, "*", SearchOption.AllDirectories)
-            Dim relative As String = file.Substring(source.Length + 1)
-            Dim target As String = Path.Combine(Folder, If(relative.EndsWith(".sql"), "data", If(relative.EndsWith(".xsd"), "schemas", If(relative.EndsWith(".xml"), "data", "scans"))), Path.GetFileName(file))
+            Dim target As String = Path.Combine(Folder, file.Substring(source.Length + 1))
+            Directory.CreateDirectory(Path.GetDirectoryName(target))
             IO.File.WriteAllText(target, IO.File.ReadAllText(file).Replace("/tmp/sas-sample", Folder))
         Next
+        ' Loads My.Settings of both parts before the appSettings are put back (see SetAppSetting).
+        Dim unused As Object = {New CoreSAS.VMR_Service.Service1, SASGUI.My.MySettings.Default.SASConfigConnectionString}
+        SetAppSetting("Mode", "now")
         Start("SqlServer.exe", SqlPort & " " & Data("") & " SASConfig=" & Data("SASConfiguration.sql") & " SASConfig=" & Data("SASConfig.sql") & " Applications=" & Data("Applications.sql"), SqlPort)
         Start("VMR.exe", "http://127.0.0.1:" & VmrPort & "/vmr-v2/Service1.asmx " & Data("applications.xml"), VmrPort)
     End Sub

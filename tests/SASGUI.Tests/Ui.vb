@@ -72,10 +72,19 @@ Friend Module Ui
         Return rows
     End Function
 
-    ''' <summary>Stands in for an edit of the test's App.config.</summary>
+    ''' <summary>
+    ''' Stands in for an edit of the tests' App.config. Once My.Settings has loaded, Mono's
+    ''' ConfigurationManager reads the test host's own configuration instead, so the tests'
+    ''' appSettings are put back first.
+    ''' </summary>
     Sub SetAppSetting(ByVal key As String, ByVal value As String)
         Dim settings As NameValueCollection = ConfigurationManager.AppSettings
         GetType(NameObjectCollectionBase).GetProperty("IsReadOnly", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(settings, False)
+        Dim file As New Xml.XmlDocument
+        file.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
+        For Each add As Xml.XmlElement In file.SelectNodes("/configuration/appSettings/add")
+            settings(add.GetAttribute("key")) = add.GetAttribute("value")
+        Next
         settings(key) = value
     End Sub
 
