@@ -159,6 +159,15 @@ Public Class ProcessTests
     End Sub
 
     <Fact>
+    Public Sub AStatementTheDatabaseRejectsIsLoggedAndTheNextConfigurationGoesOn()
+        m_sample.Query("SASConfig", "UPDATE configurations SET DBTableName = @p0 WHERE ID_Configuration = 1", "missing")
+        ProcessNow()
+        Assert.Contains("Error in main function: ", Traces())
+        Assert.Contains("no such table: missing", Traces())
+        Assert.Equal(2, Record("capture", 1)("StatusID"))
+    End Sub
+
+    <Fact>
     Public Sub TimerModeProcessesAfterItsTimerThenStartsItAgain()
         SetAppSetting("Mode", "timer")
         ProcessNow()
