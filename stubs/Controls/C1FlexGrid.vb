@@ -102,6 +102,16 @@ Namespace C1.Win.C1FlexGrid
             Next
         End Sub
 
+        ''' <summary>Adds new items to, or removes them from, the end of the list.</summary>
+        Friend Shared Sub Resize(Of T)(ByVal list As List(Of T), ByVal count As Integer, ByVal create As Func(Of T))
+            Do While list.Count < count
+                list.Add(create())
+            Loop
+            If list.Count > count Then
+                list.RemoveRange(count, list.Count - count)
+            End If
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
@@ -142,12 +152,7 @@ Namespace C1.Win.C1FlexGrid
                 Return m_list.Count
             End Get
             Set(ByVal value As Integer)
-                Do While m_list.Count < value
-                    m_list.Add(New Row(Me))
-                Loop
-                If m_list.Count > value Then
-                    m_list.RemoveRange(value, m_list.Count - value)
-                End If
+                C1FlexGrid.Resize(m_list, value, Function() New Row(Me))
                 m_grid.Invalidate()
             End Set
         End Property
@@ -224,12 +229,7 @@ Namespace C1.Win.C1FlexGrid
                 Return m_list.Count
             End Get
             Set(ByVal value As Integer)
-                Do While m_list.Count < value
-                    m_list.Add(New Column(m_grid))
-                Loop
-                If m_list.Count > value Then
-                    m_list.RemoveRange(value, m_list.Count - value)
-                End If
+                C1FlexGrid.Resize(m_list, value, Function() New Column(m_grid))
                 m_grid.Invalidate()
             End Set
         End Property
