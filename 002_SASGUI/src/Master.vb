@@ -109,7 +109,9 @@ Friend Class Master
 
     Private Sub RibbonButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RibbonButton2.Click
         ' The form is hidden, not closed, so the instance and its loaded data stay with the
-        ' caller. With ControlBox off, this button is the only way out.
+        ' caller. With ControlBox off, this button is the only way out. Mono re-enables the
+        ' windows that ShowDialog disabled only when the dialog ends with a DialogResult.
+        Me.DialogResult = DialogResult.Cancel
         Me.Hide()
     End Sub
 

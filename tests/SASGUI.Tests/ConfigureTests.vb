@@ -84,7 +84,10 @@ Public Class ConfigureTests
                               Assert.Equal("submissions", dialog.DBTableNameTextBox.Text)
                               Assert.False(dialog.RibbonButton1.Enabled)
                           End Sub)
-        Configure(m_main, Sub(dialog) Assert.Equal("Planning applications", dialog.Label2.Text))
+        Dim shownAgain As Boolean = False
+        Configure(m_main, Sub(dialog) shownAgain = dialog.Label2.Text = "Planning applications")
+        Assert.True(shownAgain)
+        Assert.True(m_main.Enabled)
         Assert.Equal("submissions", Stored("DBTableName"))
     End Sub
 
