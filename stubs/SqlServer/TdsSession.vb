@@ -89,7 +89,8 @@ Public Class TdsSession
                         Send(Done(&HFD, DoneAttention, 0, 0))
                 End Select
             Loop
-        Catch ex As IOException
+        Catch ex As Exception
+            Console.Error.WriteLine("Connection closed: " & ex.Message)
         Finally
             Close()
             m_client.Close()

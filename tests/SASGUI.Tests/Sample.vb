@@ -73,7 +73,7 @@ Public NotInheritable Class Sample
 
     Public Sub Dispose() Implements IDisposable.Dispose
         SqlConnection.ClearAllPools()
-        For Each standIn As Process In m_standIns
+        For Each standIn As Process In m_standIns.Where(Function(p) Not p.HasExited)
             standIn.Kill()
             standIn.WaitForExit()
         Next
