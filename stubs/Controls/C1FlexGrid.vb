@@ -103,7 +103,7 @@ Namespace C1.Win.C1FlexGrid
         End Sub
 
         ''' <summary>Adds new items to, or removes them from, the end of the list.</summary>
-        Friend Shared Sub Resize(Of T)(ByVal list As List(Of T), ByVal count As Integer, ByVal create As Func(Of T))
+        Friend Shared Sub ResizeList(Of T)(ByVal list As List(Of T), ByVal count As Integer, ByVal create As Func(Of T))
             Do While list.Count < count
                 list.Add(create())
             Loop
@@ -152,7 +152,7 @@ Namespace C1.Win.C1FlexGrid
                 Return m_list.Count
             End Get
             Set(ByVal value As Integer)
-                C1FlexGrid.Resize(m_list, value, Function() New Row(Me))
+                C1FlexGrid.ResizeList(m_list, value, Function() New Row(Me))
                 m_grid.Invalidate()
             End Set
         End Property
@@ -229,7 +229,7 @@ Namespace C1.Win.C1FlexGrid
                 Return m_list.Count
             End Get
             Set(ByVal value As Integer)
-                C1FlexGrid.Resize(m_list, value, Function() New Column(m_grid))
+                C1FlexGrid.ResizeList(m_list, value, Function() New Column(m_grid))
                 m_grid.Invalidate()
             End Set
         End Property
