@@ -4,7 +4,7 @@ Imports System.Globalization
 ''' <summary>
 ''' Converts between the Boolean columns of SASConfigDataSet2 and the CheckState that Master's
 ''' check boxes bind to. The .NET Framework's Binding does this by itself; Mono's asks the type
-''' converters, so Master registers this one for CheckState.
+''' converters, so Master registers this one for CheckState, once.
 ''' </summary>
 Friend Class CheckStateConverter
     Inherits EnumConverter

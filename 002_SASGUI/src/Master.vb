@@ -11,6 +11,11 @@ Friend Class Master
     ''' </summary>
     Dim selconfig = 0
 
+    Shared Sub New()
+        ' Mono's Binding needs a converter between the Boolean columns and the check boxes' CheckState.
+        ComponentModel.TypeDescriptor.AddAttributes(GetType(CheckState), New ComponentModel.TypeConverterAttribute(GetType(CheckStateConverter)))
+    End Sub
+
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If myCaller IsNot Nothing Then
             myCaller.addStatusRow("Loaded Config Form")
@@ -21,9 +26,7 @@ Friend Class Master
         ' Both views are filled before Pload clears. The bound controls fill in during this step,
         ' and their TextChanged events must not count as edits.
         ' Mono's BindingSource drops a relation DataMember that is set while its parent source is
-        ' still initializing, so the relation is named again here, once both sources are ready;
-        ' and Mono's Binding needs a converter between the Boolean columns and CheckState.
-        ComponentModel.TypeDescriptor.AddAttributes(GetType(CheckState), New ComponentModel.TypeConverterAttribute(GetType(CheckStateConverter)))
+        ' still initializing, so the relation is named again here, once both sources are ready.
         Me.Vw_configsBindingSource.DataMember = "vw_configs_vw_configsummary"
         Me.Vw_configsTableAdapter.Fill(Me.SASConfigDataSet2.vw_configs)
         Me.Vw_configsummaryTableAdapter.Fill(Me.SASConfigDataSet2.vw_configsummary)
