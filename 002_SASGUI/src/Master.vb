@@ -130,7 +130,7 @@ Friend Class Master
         End If
     End Sub
 
-    Private Sub dirlog(ByVal sender As Object, ByVal e As System.EventArgs) Handles LogDirTextBox.TextChanged
+    Private Sub dirlog(ByVal sender As Object, ByVal e As System.EventArgs)
         If Not Pload Then
             RibbonButton1.Enabled = False
             RibbonButton3.Enabled = True

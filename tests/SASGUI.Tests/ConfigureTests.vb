@@ -40,6 +40,7 @@ Public Class ConfigureTests
                               dialog.MinutesToWaitTextBox.Text = "5"
                               dialog.VerboseCheckBox.Checked = False
                               dialog.UNCPathTextBox.Text = "/srv/scans"
+                              dialog.LogDirTextBox.Text = "/srv/logs"
                               Assert.True(dialog.RibbonButton1.Enabled)
                               Assert.True(dialog.RibbonButton4.Enabled)
                               Assert.False(dialog.ComboBox1.Enabled)
@@ -51,6 +52,7 @@ Public Class ConfigureTests
         Assert.Equal(5, Stored("MinutesToWait"))
         Assert.Equal(False, Stored("Verbose"))
         Assert.Equal("/srv/scans", Stored("UNCPath"))
+        Assert.Equal("/srv/logs", Stored("LogDir"))
         Assert.Equal("Planning applications", Stored("Description"))
         Assert.Equal("VMRBarcode", Stored("VMRFileIDBarcodeFieldName"))
         Assert.Equal("capture", Stored("DBTableName", 2))
