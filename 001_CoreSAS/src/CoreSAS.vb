@@ -482,6 +482,7 @@ Public Class CoreSAS
                     File.Copy(newfn_path, dest, True)
                 Catch ex As Exception
                     ProcessActivity("Unable to copy file to " & dest & ". Error: " & ex.Message)
+                    Throw
                 End Try
 
 
@@ -666,6 +667,7 @@ Public Class CoreSAS
 
         Catch ex As Exception
             ProcessActivity("Error . " & ex.Message, True)
+            Throw
         End Try
 
     End Sub

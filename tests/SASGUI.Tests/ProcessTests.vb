@@ -123,6 +123,21 @@ Public Class ProcessTests
     End Sub
 
     <Fact>
+    Public Sub ARecordWhosePackageCannotBeMadeOrDeliveredIsLeftForTheNextRun()
+        ' Planning applications cannot load the document schema; the capture cannot reach LADS.
+        Dim schemas As String = Path.Combine(Sample.Folder, "schemas1")
+        Directory.CreateDirectory(schemas)
+        File.Copy(Path.Combine(Sample.Folder, "schemas", "ApplicationDetails.xsd"), Path.Combine(schemas, "ApplicationDetails.xsd"))
+        m_sample.Query("SASConfig", "UPDATE configurations SET SchemaLocation = @p0 WHERE ID_Configuration = 1", schemas)
+        m_sample.Query("SASConfig", "UPDATE configurations SET LADSDirectory = @p0 WHERE ID_Configuration = 2", Path.Combine(Sample.Folder, "missing"))
+        ProcessNow()
+        Assert.Equal(1, Record("submissions", 1)("StatusID"))
+        Assert.Equal(1, Record("capture", 1)("StatusID"))
+        Assert.Empty(Directory.GetFiles(Path.Combine(Sample.Folder, "lads")))
+        Assert.Equal(1, VmrStatus("VMR0002"))
+    End Sub
+
+    <Fact>
     Public Sub AnUnknownBarcodeAtVmrIsLoggedAsAnErrorAndTheRecordIsStillUpdated()
         m_sample.Query("Applications", "UPDATE submissions SET VMRBarcode = @p0 WHERE ID = 1", "VMR9999")
         ProcessNow()
