@@ -101,95 +101,102 @@ Public Class CoreSAS
     End Sub
 
     Private Sub NewTimerElapsedFunction(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs)
-        For Each dr As DataRow In DatabasesToProcess.Rows
-            GetConfigurationFromDataBase(dr("ID_Configuration"))
+        Try
+            For Each dr As DataRow In DatabasesToProcess.Rows
+                GetConfigurationFromDataBase(dr("ID_Configuration"))
 
+                If UCase(Mode) = "TIMER" Then
+                    LogDir = dr("Logdir")
+                Else
+                    LogDir = GetConfigurationSetting("LogDirectory", "c:\")
+
+                End If
+                ProcessActivity("SAS configuration being loaded from database - id_configuration:" & dr("ID_Configuration"), True)
+                CurrentStatus = "Loading Configuration for : " & dr("description")
+                AddPhysicalDocuments = dr("ExpectingScannedDocuments")
+
+                AD_SubmissionID = dr("DBField_submissionID")
+                AD_objectType = dr("DBField_ObjectType")
+                AD_Description = dr("DBField_Description")
+                AD_DateSubmitted = dr("DBField_DateSubmitted")
+                AD_DateEntered = dr("DBField_DateEntered")
+
+                SchemaLocations = dr("SchemaLocation")
+                ProcessActivity("Schema Location: " & SchemaLocations)
+                stringlist = dr("ApplicationFieldNamesList")
+                ProcessActivity("List of specific Application field names:" & stringlist)
+                OutputFolder = dr("OutputFolder")
+                StatusField = dr("DBField_statusid")
+                DBConnectionString = dr("DataBaseConnectionString")
+                ProcessActivity("Database connection string:" & DBConnectionString)
+                AFField = dr("DBField_ApplicationFormIndicator")
+                DBTableName = dr("DBTableName")
+                IS_CaptureDB = dr("ISCaptureDB")
+                CaptureVersion = dr("CaptureVersion")
+
+                If IS_CaptureDB = True Then
+                    Select Case CaptureVersion
+                        Case "DC"
+                            ExtractRecordsSQL = "select * from " & DBTableName & " where " & StatusField & " = 1 and " & _
+                                "(IS_planningapplication = -1 or is_advertisementconsent = -1 or is_woodland = -1 or is_householder = -1 or " & _
+                                "is_listedbuilding = -1 or is_LDC192 = -1 or is_LDC191 = -1)"
+                        Case "BC"
+                            ExtractRecordsSQL = "select * from " & DBTableName & " where " & StatusField & " = 1 and " & _
+                               "(IS_fullplans = -1 or is_buildingnotice = -1 or is_regularisationcert = -1 or is_replacementdandw = -1)"
+                        Case Else
+                            ProcessActivity("Unrecognised Capture Version specified : " & CaptureVersion)
+                    End Select
+                Else
+                    ExtractRecordsSQL = "select * from " & DBTableName & " where " & StatusField & " = 1 and " & AFField & " = 1 "
+
+                End If
+
+                ExtractDocumentInfoSQL = "select * from " & DBTableName & " where " & AD_SubmissionID & " = "
+
+                AD_DZAFileName = dr("DBField_DZAFilename")
+                AD_SASsubmittedDateField = dr("DBField_SASSubmittedDate")
+                NewStatusValue = dr("NewStatusValue")
+
+                If IS_CaptureDB = True Then
+                    UpdateRecordSQL = "update " & DBTableName & " set " & _
+                                    StatusField & "= " & NewStatusValue & "," & AD_SASsubmittedDateField & "='" & Now() & "', Processed=-1, " & _
+                                    AD_DZAFileName & "='{{DZAFilename}}' where " & AD_SubmissionID & " = '"
+                Else
+                    UpdateRecordSQL = "update " & DBTableName & " set " & _
+                                              StatusField & "= " & NewStatusValue & "," & AD_SASsubmittedDateField & "='" & Now() & "', Processed=1," & _
+                                              AD_DZAFileName & "='{{DZAFilename}}' where " & AFField & " = 1 and " & AD_SubmissionID & " = '"
+
+                End If
+                AuthorityID = dr("AuthorityID")
+                systemID = dr("SystemID")
+                IDField = dr("DBField_IDField")
+                LADSDirectory = dr("LADSDirectory")
+
+                PD_ListOfFields = dr("DocumentFieldNamesList")
+                PD_FileName = dr("DBField_Filename")
+                PD_DocNo = dr("DBField_DocNo")
+                PD_SheetNo = dr("DBField_SheetNo")
+                PD_RevNo = dr("DBField_RevNo")
+                PD_Description = dr("DBField_Description")
+                PD_DateCreated = dr("DBField_DateEntered")
+                PD_DocumentType = dr("DBField_DocType")
+
+                AccessDB = dr("AccessDB")
+                MappedDriveLetter = dr("MappedDriveLetter")
+                UNCPath = dr("UNCPath")
+
+                VMRFileIDBarcodeFieldName = dr("VMRFileIDBarcodeFieldName")
+
+                ProcessActivity("Loaded Config for " & dr("description") & ". ExtractRecordsSQL:" & ExtractRecordsSQL)
+
+                tmrMain_Elapsed(Nothing, e)
+            Next
+        Finally
             If UCase(Mode) = "TIMER" Then
-                LogDir = dr("Logdir")
-            Else
-                LogDir = GetConfigurationSetting("LogDirectory", "c:\")
-
+                ProcessActivity("Restarted timer @ " & Now().ToString)
+                tmrMain.Start()
             End If
-            ProcessActivity("SAS configuration being loaded from database - id_configuration:" & dr("ID_Configuration"), True)
-            CurrentStatus = "Loading Configuration for : " & dr("description")
-            AddPhysicalDocuments = dr("ExpectingScannedDocuments")
-
-            AD_SubmissionID = dr("DBField_submissionID")
-            AD_objectType = dr("DBField_ObjectType")
-            AD_Description = dr("DBField_Description")
-            AD_DateSubmitted = dr("DBField_DateSubmitted")
-            AD_DateEntered = dr("DBField_DateEntered")
-
-            SchemaLocations = dr("SchemaLocation")
-            ProcessActivity("Schema Location: " & SchemaLocations)
-            stringlist = dr("ApplicationFieldNamesList")
-            ProcessActivity("List of specific Application field names:" & stringlist)
-            OutputFolder = dr("OutputFolder")
-            StatusField = dr("DBField_statusid")
-            DBConnectionString = dr("DataBaseConnectionString")
-            ProcessActivity("Database connection string:" & DBConnectionString)
-            AFField = dr("DBField_ApplicationFormIndicator")
-            DBTableName = dr("DBTableName")
-            IS_CaptureDB = dr("ISCaptureDB")
-            CaptureVersion = dr("CaptureVersion")
-
-            If IS_CaptureDB = True Then
-                Select Case CaptureVersion
-                    Case "DC"
-                        ExtractRecordsSQL = "select * from " & DBTableName & " where " & StatusField & " = 1 and " & _
-                            "(IS_planningapplication = -1 or is_advertisementconsent = -1 or is_woodland = -1 or is_householder = -1 or " & _
-                            "is_listedbuilding = -1 or is_LDC192 = -1 or is_LDC191 = -1)"
-                    Case "BC"
-                        ExtractRecordsSQL = "select * from " & DBTableName & " where " & StatusField & " = 1 and " & _
-                           "(IS_fullplans = -1 or is_buildingnotice = -1 or is_regularisationcert = -1 or is_replacementdandw = -1)"
-                    Case Else
-                        ProcessActivity("Unrecognised Capture Version specified : " & CaptureVersion)
-                End Select
-            Else
-                ExtractRecordsSQL = "select * from " & DBTableName & " where " & StatusField & " = 1 and " & AFField & " = 1 "
-
-            End If
-
-            ExtractDocumentInfoSQL = "select * from " & DBTableName & " where " & AD_SubmissionID & " = "
-
-            AD_DZAFileName = dr("DBField_DZAFilename")
-            AD_SASsubmittedDateField = dr("DBField_SASSubmittedDate")
-            NewStatusValue = dr("NewStatusValue")
-
-            If IS_CaptureDB = True Then
-                UpdateRecordSQL = "update " & DBTableName & " set " & _
-                                StatusField & "= " & NewStatusValue & "," & AD_SASsubmittedDateField & "='" & Now() & "', Processed=-1, " & _
-                                AD_DZAFileName & "='{{DZAFilename}}' where " & AD_SubmissionID & " = '"
-            Else
-                UpdateRecordSQL = "update " & DBTableName & " set " & _
-                                          StatusField & "= " & NewStatusValue & "," & AD_SASsubmittedDateField & "='" & Now() & "', Processed=1," & _
-                                          AD_DZAFileName & "='{{DZAFilename}}' where " & AFField & " = 1 and " & AD_SubmissionID & " = '"
-
-            End If
-            AuthorityID = dr("AuthorityID")
-            systemID = dr("SystemID")
-            IDField = dr("DBField_IDField")
-            LADSDirectory = dr("LADSDirectory")
-
-            PD_ListOfFields = dr("DocumentFieldNamesList")
-            PD_FileName = dr("DBField_Filename")
-            PD_DocNo = dr("DBField_DocNo")
-            PD_SheetNo = dr("DBField_SheetNo")
-            PD_RevNo = dr("DBField_RevNo")
-            PD_Description = dr("DBField_Description")
-            PD_DateCreated = dr("DBField_DateEntered")
-            PD_DocumentType = dr("DBField_DocType")
-
-            AccessDB = dr("AccessDB")
-            MappedDriveLetter = dr("MappedDriveLetter")
-            UNCPath = dr("UNCPath")
-
-            VMRFileIDBarcodeFieldName = dr("VMRFileIDBarcodeFieldName")
-
-            ProcessActivity("Loaded Config for " & dr("description") & ". ExtractRecordsSQL:" & ExtractRecordsSQL)
-
-            tmrMain_Elapsed(sender, e)
-        Next
+        End Try
 
     End Sub
 
@@ -540,13 +547,14 @@ Public Class CoreSAS
             command.dispose()
 
 
-            If UCase(Mode) = "TIMER" Then
+            If sender IsNot Nothing Then
                 ProcessActivity("Restarted timer @ " & Now().ToString)
                 tmrMain.Start()
 
             End If
         Catch ex As Exception
             ProcessActivity("Error in main function: " & ex.Message, True)
+            If sender IsNot Nothing Then tmrMain.Start()
         End Try
     End Sub
 

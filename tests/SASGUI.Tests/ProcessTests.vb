@@ -185,10 +185,15 @@ Public Class ProcessTests
     <Fact>
     Public Sub TimerModeProcessesAfterItsTimerThenStartsItAgain()
         SetAppSetting("Mode", "timer")
+        ' The capture configuration's schema folder is missing at the first run, which ends in an error.
+        Dim schemas As String = Path.Combine(Sample.Folder, "schemas2")
+        m_sample.Query("SASConfig", "UPDATE configurations SET SchemaLocation = @p0 WHERE ID_Configuration = 2", schemas)
         ProcessNow()
         Assert.Equal(1, Record("submissions", 1)("StatusID"))
-        WaitFor(Function() CInt(Record("capture", 1)("StatusID")) = 2)
+        WaitFor(Function() Directory.Exists(TraceFile("")) AndAlso Traces().Contains("Error in main function: "))
         Assert.Equal(2, Record("submissions", 1)("StatusID"))
+        FileIO.FileSystem.CopyDirectory(Path.Combine(Sample.Folder, "schemas"), schemas)
+        WaitFor(Function() CInt(Record("capture", 1)("StatusID")) = 2)
         Assert.Contains("Restarted timer @", Traces())
     End Sub
 
@@ -201,6 +206,9 @@ Public Class ProcessTests
         WaitFor(Function() CInt(Record("submissions", 1)("StatusID")) = 2)
         Assert.Equal(2, VmrStatus("VMR0001"))
         Assert.True(File.Exists(Path.Combine(Sample.Folder, "lads", "{101-1-1}_newapp.dza")))
+        ' The next tick processes the record again once it is back at status 1.
+        m_sample.Query("Applications", "UPDATE submissions SET StatusID = @p0 WHERE ID = 1", 1)
+        WaitFor(Function() CInt(Record("submissions", 1)("StatusID")) = 2)
     End Sub
 
 End Class
