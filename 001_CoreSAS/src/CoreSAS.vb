@@ -145,6 +145,7 @@ Public Class CoreSAS
                                "(IS_fullplans = -1 or is_buildingnotice = -1 or is_regularisationcert = -1 or is_replacementdandw = -1)"
                         Case Else
                             ProcessActivity("Unrecognised Capture Version specified : " & CaptureVersion)
+                            Continue For
                     End Select
                 Else
                     ExtractRecordsSQL = "select * from " & DBTableName & " where " & StatusField & " = 1 and " & AFField & " = 1 "

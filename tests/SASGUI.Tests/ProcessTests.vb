@@ -170,6 +170,7 @@ Public Class ProcessTests
         m_sample.Query("SASConfig", "UPDATE configurations SET CaptureVersion = @p0 WHERE ID_Configuration = 2", "XX")
         ProcessNow()
         Assert.Contains("Unrecognised Capture Version specified : XX", Traces())
+        Assert.DoesNotContain("Loaded Config for Building control capture. ExtractRecordsSQL:select * from submissions", Traces())
         Assert.Equal(1, Record("capture", 1)("StatusID"))
     End Sub
 
