@@ -470,6 +470,7 @@ Public Class CoreSAS
                     Dim buffer(File.Length) As Byte
 
                     File.Read(buffer, 0, buffer.Length - 1)
+                    File.Close()
 
                     Dim entry As New ZipEntry(ZipEntry.CleanName(gFileInfo.Name))
 

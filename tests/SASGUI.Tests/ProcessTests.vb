@@ -69,6 +69,9 @@ Public Class ProcessTests
         End Try
 
         Dim folder As String = Path.Combine(Sample.Folder, "output", "PA-2026-0001")
+        ' Processing leaves no file of the packages open.
+        Dim openFiles As New ProcessStartInfo("ls", "-l /proc/" & Process.GetCurrentProcess().Id & "/fd") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Assert.DoesNotContain(Path.Combine(Sample.Folder, "output"), Process.Start(openFiles).StandardOutput.ReadToEnd())
         Dim dza As DataSet = Package("PA-2026-0001")
         Dim details As DataRow = dza.Tables("ApplicationDetails").Rows(0)
         Assert.Equal("PA-2026-0001", details("SubmissionID"))
