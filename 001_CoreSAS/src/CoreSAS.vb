@@ -88,6 +88,7 @@ Public Class CoreSAS
         DatabasesToProcess.Clear()
         ADP.SelectCommand = dt_command
         ADP.Fill(DatabasesToProcess)
+        cn.Close()
 
         If UCase(Mode) = "TIMER" Then
             tmrMain.Interval = CInt(ConfigurationManager.AppSettings("MinutesToWait")) * 60000
@@ -214,7 +215,9 @@ Public Class CoreSAS
         dt_command.Connection = cn
         Dim ADP As New SqlClient.SqlDataAdapter
         ADP.SelectCommand = dt_command
+        Configs.Clear()
         ADP.Fill(Configs)
+        cn.Close()
 
     End Sub
 

@@ -71,7 +71,11 @@ Public Class ProcessTests
         Dim folder As String = Path.Combine(Sample.Folder, "output", "PA-2026-0001")
         ' Processing leaves no file of the packages open.
         Dim openFiles As New ProcessStartInfo("ls", "-l /proc/" & Process.GetCurrentProcess().Id & "/fd") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Assert.DoesNotContain(Path.Combine(Sample.Folder, "output"), Process.Start(openFiles).StandardOutput.ReadToEnd())
+        Dim descriptors As String = Process.Start(openFiles).StandardOutput.ReadToEnd()
+        Assert.DoesNotContain(Path.Combine(Sample.Folder, "output"), descriptors)
+        ' Nor more than one open connection to each database: port 14330 is 37FA, state 01 is open.
+        Dim connections = File.ReadAllLines("/proc/net/tcp").Select(Function(l) l.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)).Where(Function(f) f(2).EndsWith(":37FA") AndAlso f(3) = "01" AndAlso descriptors.Contains("socket:[" & f(9) & "]"))
+        Assert.InRange(connections.Count(), 1, 2)
         Dim dza As DataSet = Package("PA-2026-0001")
         Dim details As DataRow = dza.Tables("ApplicationDetails").Rows(0)
         Assert.Equal("PA-2026-0001", details("SubmissionID"))
