@@ -341,6 +341,7 @@ Public Class CoreSAS
 
     Private Sub tmrMain_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs)
         tmrMain.Stop()
+        Dim command As Object = Nothing
         Try
             ProcessActivity("Timer Elapsed", True)
             Dim dtApplicationDetails As New DataTable
@@ -359,8 +360,6 @@ Public Class CoreSAS
             For argument As Integer = 0 To _s.Length - 1
                 AddColumn(dt, _s(argument), NewColType.NewColString)
             Next
-
-            Dim command As Object
 
             If AccessDB Then
                 ProcessActivity("Using OLEDB connection")
@@ -559,6 +558,7 @@ Public Class CoreSAS
             End If
         Catch ex As Exception
             ProcessActivity("Error in main function: " & ex.Message, True)
+            If command IsNot Nothing Then command.Close()
             If sender IsNot Nothing Then tmrMain.Start()
         End Try
     End Sub
