@@ -462,29 +462,32 @@ Public Class CoreSAS
                 Dim newfn_path As String = Path.Combine(ZippedLocation, newfn)
 
                 Dim zipOutputStream1 As New ZipOutputStream(File.Create(newfn_path))
-                zipOutputStream1.SetLevel(9)
-                zipOutputStream1.Password = "ZIP_PASSWORD_PLACEHOLDER"
-                '-- to compress the output file to the maximum
-                Dim gDirectoryInfo As New DirectoryInfo(ApplicationStoreLocation)
-                For Each gFileInfo As FileInfo In gDirectoryInfo.GetFiles()
+                Try
+                    zipOutputStream1.SetLevel(9)
+                    zipOutputStream1.Password = "ZIP_PASSWORD_PLACEHOLDER"
+                    '-- to compress the output file to the maximum
+                    Dim gDirectoryInfo As New DirectoryInfo(ApplicationStoreLocation)
+                    For Each gFileInfo As FileInfo In gDirectoryInfo.GetFiles()
 
-                    Dim File As System.IO.FileStream = System.IO.File.OpenRead(gFileInfo.FullName)
-                    Dim buffer(File.Length) As Byte
+                        Dim File As System.IO.FileStream = System.IO.File.OpenRead(gFileInfo.FullName)
+                        Dim buffer(File.Length) As Byte
 
-                    File.Read(buffer, 0, buffer.Length - 1)
-                    File.Close()
+                        File.Read(buffer, 0, buffer.Length - 1)
+                        File.Close()
 
-                    Dim entry As New ZipEntry(ZipEntry.CleanName(gFileInfo.Name))
+                        Dim entry As New ZipEntry(ZipEntry.CleanName(gFileInfo.Name))
 
-                    entry.DateTime = DateTime.Now
-                    entry.Comment = "Application Document file"
+                        entry.DateTime = DateTime.Now
+                        entry.Comment = "Application Document file"
 
-                    zipOutputStream1.PutNextEntry(entry)
-                    zipOutputStream1.Write(buffer, 0, buffer.Length - 1)
-                Next
-                gDirectoryInfo = Nothing
-                zipOutputStream1.Finish()
-                zipOutputStream1.Close()
+                        zipOutputStream1.PutNextEntry(entry)
+                        zipOutputStream1.Write(buffer, 0, buffer.Length - 1)
+                    Next
+                    gDirectoryInfo = Nothing
+                    zipOutputStream1.Finish()
+                Finally
+                    zipOutputStream1.Close()
+                End Try
                 zipOutputStream1 = Nothing
 
                 Dim dest As String = Path.Combine(LADSDirectory, newfn)
