@@ -733,7 +733,7 @@ Public Class CoreSAS
                 Dim adp As New System.Data.OleDb.OleDbDataAdapter()
                 adp.SelectCommand = cmd
                 adp.Fill(dt)
-                If _result <> "0" Then
+                If dt.Rows.Count > 0 Then
                     _result = dt.Rows(0).Item("ObjectType")
                 End If
 
@@ -749,7 +749,7 @@ Public Class CoreSAS
                 Dim adp1 As New SqlClient.SqlDataAdapter()
                 adp1.SelectCommand = cmd
                 adp1.Fill(dt)
-                If _result <> "0" Then
+                If dt.Rows.Count > 0 Then
                     _result = dt.Rows(0).Item("ObjectType")
                 End If
 
