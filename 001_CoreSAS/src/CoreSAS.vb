@@ -92,7 +92,6 @@ Public Class CoreSAS
 
         If UCase(Mode) = "TIMER" Then
             tmrMain.Interval = CInt(ConfigurationManager.AppSettings("MinutesToWait")) * 60000
-            tmrMain.Interval = 61000
             tmrMain.Enabled = True
             AddHandler tmrMain.Elapsed, AddressOf NewTimerElapsedFunction
             tmrMain.Start()
@@ -300,7 +299,6 @@ Public Class CoreSAS
             ProcessActivity("End of start monitor routine. ExtractRecordsSQL:" & ExtractRecordsSQL)
 
             tmrMain.Interval = CInt(ConfigurationManager.AppSettings("MinutesToWait")) * 60000
-            tmrMain.Interval = 61000
             tmrMain.Enabled = True
             AddHandler tmrMain.Elapsed, AddressOf tmrMain_Elapsed
             tmrMain.Start()
