@@ -44,6 +44,11 @@ Public Class ProcessTests
         Return String.Join(vbLf, Directory.GetFiles(TraceFile(""), "WW.*.txt").Select(Function(f) File.ReadAllText(f)))
     End Function
 
+    ''' <summary>The "Restarted timer @" lines, which end each tick, so that no tick still writes once the test ends.</summary>
+    Private Shared Function Restarts() As Integer
+        Return Traces().Split(vbLf).Count(Function(line) line.Contains("Restarted timer @"))
+    End Function
+
     Private Sub ProcessNow()
         m_core = New CoreSAS.CoreSAS
         m_core.Startmonitor2()
@@ -202,7 +207,7 @@ Public Class ProcessTests
         Assert.Equal(2, Record("submissions", 1)("StatusID"))
         FileIO.FileSystem.CopyDirectory(Path.Combine(Sample.Folder, "schemas"), schemas)
         WaitFor(Function() CInt(Record("capture", 1)("StatusID")) = 2)
-        Assert.Contains("Restarted timer @", Traces())
+        WaitFor(Function() Restarts() = 2)
     End Sub
 
     <Fact>
@@ -217,6 +222,7 @@ Public Class ProcessTests
         ' The next tick processes the record again once it is back at status 1.
         m_sample.Query("Applications", "UPDATE submissions SET StatusID = @p0 WHERE ID = 1", 1)
         WaitFor(Function() CInt(Record("submissions", 1)("StatusID")) = 2)
+        WaitFor(Function() Restarts() = 2)
     End Sub
 
 End Class
