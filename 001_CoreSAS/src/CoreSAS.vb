@@ -339,7 +339,7 @@ Public Class CoreSAS
 
     Private Sub tmrMain_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs)
         tmrMain.Stop()
-        Dim command As Object = Nothing
+        Dim connection As Object = Nothing
         Try
             ProcessActivity("Timer Elapsed", True)
             Dim dtApplicationDetails As New DataTable
@@ -361,28 +361,28 @@ Public Class CoreSAS
 
             If AccessDB Then
                 ProcessActivity("Using OLEDB connection")
-                command = New OleDb.OleDbConnection
-                With command
+                connection = New OleDb.OleDbConnection
+                With connection
                     .ConnectionString = DBConnectionString
                     .Open()
                 End With
                 Dim dt_command As New OleDb.OleDbCommand
                 dt_command.CommandText = ExtractRecordsSQL
-                dt_command.Connection = command
+                dt_command.Connection = connection
                 Dim ADP As New OleDb.OleDbDataAdapter
                 ADP.SelectCommand = dt_command
                 ADP.Fill(dtApplicationDetails)
             Else
                 ProcessActivity("Using SQL connection")
 
-                command = New SqlClient.SqlConnection
-                With command
+                connection = New SqlClient.SqlConnection
+                With connection
                     .ConnectionString = DBConnectionString
                     .Open()
                 End With
                 Dim dt_command As New SqlClient.SqlCommand
                 dt_command.CommandText = ExtractRecordsSQL
-                dt_command.Connection = command
+                dt_command.Connection = connection
                 Dim ADP As New SqlClient.SqlDataAdapter
                 ADP.SelectCommand = dt_command
                 ADP.Fill(dtApplicationDetails)
@@ -415,7 +415,7 @@ Public Class CoreSAS
 
                 ' objecttype is a lookup field and it will use a callback to get its value from the existing table
                 If IS_CaptureDB = True Then
-                    dt_row("ID_objectType") = GetObjectType(dr(AD_objectType), command)
+                    dt_row("ID_objectType") = GetObjectType(dr(AD_objectType), connection)
                 Else
                     LoadField("ID_objectType", AD_objectType, dt_row, dr)
                 End If
@@ -437,7 +437,7 @@ Public Class CoreSAS
                 End If
 
                 If AddPhysicalDocuments Then
-                    AddDocuments(_dza, dr(AD_SubmissionID), command, ApplicationStoreLocation, dr(PD_FileName))
+                    AddDocuments(_dza, dr(AD_SubmissionID), connection, ApplicationStoreLocation, dr(PD_FileName))
                 End If
 
                 _dza.WriteXml(Path.Combine(ApplicationStoreLocation, "dza.xml"))
@@ -509,13 +509,13 @@ Public Class CoreSAS
                 If AccessDB Then
                     Dim cmd As New System.Data.OleDb.OleDbCommand
                     cmd.CommandText = _sql
-                    cmd.Connection = command
+                    cmd.Connection = connection
 
                     RecCount = cmd.ExecuteNonQuery()
                 Else
                     Dim cmd As New sqlclient.SqlCommand
                     cmd.CommandText = _sql
-                    cmd.Connection = command
+                    cmd.Connection = connection
                     RecCount = cmd.ExecuteNonQuery()
                 End If
                 ProcessActivity("number of records updated:" & RecCount)
@@ -548,8 +548,8 @@ Public Class CoreSAS
             Next
 
             CurrentStatus = "Finished. Processed " & (counter - 1) & " records"
-            command.close()
-            command.dispose()
+            connection.close()
+            connection.dispose()
 
 
             If sender IsNot Nothing Then
@@ -559,7 +559,7 @@ Public Class CoreSAS
             End If
         Catch ex As Exception
             ProcessActivity("Error in main function: " & ex.Message, True)
-            If command IsNot Nothing Then command.Close()
+            If connection IsNot Nothing Then connection.Close()
             If sender IsNot Nothing Then tmrMain.Start()
         End Try
     End Sub
