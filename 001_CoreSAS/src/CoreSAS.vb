@@ -34,7 +34,7 @@ Public Class CoreSAS
     Private AD_DateSubmitted As String
     Private AD_DateEntered As String
     Private SchemaLocations As String
-    Private stringlist As String
+    Private AD_ListOfFields As String
     Private arrList() As String
     Private OutputFolder As String
     Private StatusField As String
@@ -123,8 +123,8 @@ Public Class CoreSAS
 
                 SchemaLocations = dr("SchemaLocation")
                 ProcessActivity("Schema Location: " & SchemaLocations)
-                stringlist = dr("ApplicationFieldNamesList")
-                ProcessActivity("List of specific Application field names:" & stringlist)
+                AD_ListOfFields = dr("ApplicationFieldNamesList")
+                ProcessActivity("List of specific Application field names:" & AD_ListOfFields)
                 OutputFolder = dr("OutputFolder")
                 StatusField = dr("DBField_statusid")
                 DBConnectionString = dr("DataBaseConnectionString")
@@ -243,8 +243,8 @@ Public Class CoreSAS
 
             SchemaLocations = ConfigurationManager.AppSettings("SchemaLocation")
             ProcessActivity("Schema Location: " & SchemaLocations)
-            stringlist = ConfigurationManager.AppSettings("ApplicationFieldNamesList")
-            ProcessActivity("List of specific Application field names:" & stringlist)
+            AD_ListOfFields = ConfigurationManager.AppSettings("ApplicationFieldNamesList")
+            ProcessActivity("List of specific Application field names:" & AD_ListOfFields)
             OutputFolder = ConfigurationManager.AppSettings("OutputFolder")
             StatusField = ConfigurationManager.AppSettings("DBField.statusid")
             DBConnectionString = ConfigurationManager.AppSettings("DataBaseConnectionString")
@@ -352,11 +352,11 @@ Public Class CoreSAS
             dt.ReadXmlSchema(Path.Combine(SchemaLocations, "ApplicationDetails.xsd"))
 
             ' Assume that application form has to be present
-            Dim _s() As String = Split(stringlist, ",")
-            ProcessActivity("String List: " & stringlist)
+            Dim _s() As String = Split(AD_ListOfFields, ",")
+            ProcessActivity("String List: " & AD_ListOfFields)
 
-            For argument As Integer = 0 To _s.Length - 1
-                AddColumn(dt, _s(argument), NewColType.NewColString)
+            For i As Integer = 0 To _s.Length - 1
+                AddColumn(dt, _s(i), NewColType.NewColString)
             Next
 
             If AccessDB Then
@@ -393,22 +393,22 @@ Public Class CoreSAS
             counter = 1
             For Each dr As DataRow In dtApplicationDetails.Rows
 
-                Dim sad_str As String = ""
-                sad_str = "Processing record " & counter & " of " & dtApplicationDetails.Rows.Count
+                Dim statusText As String = ""
+                statusText = "Processing record " & counter & " of " & dtApplicationDetails.Rows.Count
                 Try
-                    sad_str = sad_str & " (Submission ID:" & dr(AD_SubmissionID).ToString() & ")"
+                    statusText = statusText & " (Submission ID:" & dr(AD_SubmissionID).ToString() & ")"
                 Catch
-                    sad_str = sad_str & " (Submission ID:Unknown)"
+                    statusText = statusText & " (Submission ID:Unknown)"
                 End Try
-                CurrentStatus = sad_str
+                CurrentStatus = statusText
                 counter += 1
                 dt_row = dt.NewRow
                 ' added dynamic column
-                For argument As Integer = 0 To _s.Length() - 1
+                For i As Integer = 0 To _s.Length() - 1
                     Try
-                        dt_row(_s(argument)) = dr(_s(argument))
+                        dt_row(_s(i)) = dr(_s(i))
                     Catch
-                        ProcessActivity("Field " & _s(argument) & "not found in database")
+                        ProcessActivity("Field " & _s(i) & "not found in database")
                     End Try
 
                 Next
@@ -467,11 +467,11 @@ Public Class CoreSAS
                     Dim gDirectoryInfo As New DirectoryInfo(ApplicationStoreLocation)
                     For Each gFileInfo As FileInfo In gDirectoryInfo.GetFiles()
 
-                        Dim File As System.IO.FileStream = System.IO.File.OpenRead(gFileInfo.FullName)
-                        Dim buffer(File.Length) As Byte
+                        Dim stream As System.IO.FileStream = System.IO.File.OpenRead(gFileInfo.FullName)
+                        Dim buffer(stream.Length) As Byte
 
-                        File.Read(buffer, 0, buffer.Length - 1)
-                        File.Close()
+                        stream.Read(buffer, 0, buffer.Length - 1)
+                        stream.Close()
 
                         Dim entry As New ZipEntry(ZipEntry.CleanName(gFileInfo.Name))
 
@@ -612,8 +612,8 @@ Public Class CoreSAS
             Dim _s() As String = Split(PD_ListOfFields, ",")
             ProcessActivity("Field List String : " & PD_ListOfFields)
 
-            For argument As Integer = 0 To _s.Length - 1
-                AddColumn(dtPhysicalDocs, _s(argument), NewColType.NewColString)
+            For i As Integer = 0 To _s.Length - 1
+                AddColumn(dtPhysicalDocs, _s(i), NewColType.NewColString)
             Next
 
             Dim FileLength As Integer
