@@ -616,7 +616,6 @@ Public Class CoreSAS
                 AddColumn(dtPhysicalDocs, _s(i), NewColType.NewColString)
             Next
 
-            Dim FileLength As Integer
             For Each dr_each As DataRow In _dtDocstoProcess.Rows
                 Path_FileName = ReplaceMappedPath(dr_each(PD_FileName))
                 ProcessActivity("Processing file : " & Path_FileName & " - value in DB - " & dr_each(PD_FileName))
@@ -744,9 +743,6 @@ Public Class CoreSAS
                 Dim adp As New SqlClient.SqlDataAdapter()
                 adp.SelectCommand = cmd
                 adp.Fill(dt)
-                Dim adp1 As New SqlClient.SqlDataAdapter()
-                adp1.SelectCommand = cmd
-                adp1.Fill(dt)
                 If dt.Rows.Count > 0 Then
                     _result = dt.Rows(0).Item("ObjectType")
                 End If

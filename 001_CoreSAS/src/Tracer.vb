@@ -24,7 +24,6 @@ Public Class Tracer
     End Sub
 
     Public Shared Function GetTraceDir(ByVal v_username) As String
-        Dim x As New CoreSAS
         Dim v_dir As String
 
         v_dir = CoreSAS.LogDir
