@@ -6,16 +6,16 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 sample=/tmp/sas-sample
-for project in 002_SASGUI/src stubs/SqlServer stubs/VMR; do dotnet build -v q --nologo "$project"; done
+for project in SASGUI stubs/SqlServer stubs/VMR; do dotnet build -v q --nologo "$project"; done
 
 rm -rf "$sample"
 mkdir -p "$sample"/{data,schemas,output,lads,logs,scans}
-cp 001_CoreSAS/src/Schemas/*.xsd "$sample/schemas/"
+cp CoreSAS/Schemas/*.xsd "$sample/schemas/"
 cp stubs/SqlServer/sample/scans/* "$sample/scans/"
 cp stubs/VMR/sample/applications.xml "$sample/data/"
 
 mono stubs/SqlServer/bin/Debug/net48/SqlServer.exe 14330 "$sample/data" \
-    SASConfig=001_CoreSAS/src/SASConfiguration.sql SASConfig=stubs/SqlServer/sample/SASConfig.sql \
+    SASConfig=CoreSAS/SASConfiguration.sql SASConfig=stubs/SqlServer/sample/SASConfig.sql \
     Applications=stubs/SqlServer/sample/Applications.sql &
 standins=$!
 mono stubs/VMR/bin/Debug/net48/VMR.exe http://127.0.0.1:18080/vmr-v2/Service1.asmx "$sample/data/applications.xml" &
@@ -25,5 +25,5 @@ for port in 14330 18080; do
     until (exec 3<>/dev/tcp/127.0.0.1/$port) 2>/dev/null; do sleep 0.2; done
 done
 
-cd 002_SASGUI/src/bin/Debug/net48
+cd SASGUI/bin/Debug/net48
 if [ -n "${DISPLAY:-}" ]; then mono SASGUI.exe; else xvfb-run -a mono SASGUI.exe; fi
